@@ -38,12 +38,14 @@ Public Class form1
         ' Only this block tunes. It is tested before the preset branches, so a click that stores a
         ' preset and resets the state to "Set freq" does not also tune on that same click.
         If FreqButtonControl = "Set freq" Then
-            If TextBox1.Text <> "" Then
-                ' The typed text is in MHz and converts implicitly, so non-numeric text throws
-                ' here. For example, "145.5" sends 145500000 Hz. With an empty box FreqCheck stays
-                ' 0 and only the mode is sent.
+            If IsNumeric(TextBox1.Text) Then
+                ' The typed text is in MHz and is used only when it is a number. For example,
+                ' "145.5" sends 145500000 Hz. Otherwise FreqCheck takes the rig's own frequency and
+                ' only the mode is sent.
                 FreqCheck = TextBox1.Text
                 rig.Rig1.Freq = TextBox1.Text * 1000000
+            Else
+                FreqCheck = rig.Rig1.Freq / 1000000
             End If
             ' Each mode radio button is cleared after its mode is sent, so a mode is applied once
             ' and later clicks only retune.
@@ -53,8 +55,8 @@ Public Class form1
             End If
             If RadioButton2.Checked Then
                 ' The SSB value depends on the typed MHz. For 14.2 it sends 33554432, which
-                ' Timer1_Tick reads back as &H2000000. For 7.1 or an empty box it sends 67108864,
-                ' read back as &H4000000.
+                ' Timer1_Tick reads back as &H2000000. For 7.1, or an empty box on a rig below
+                ' 10 MHz, it sends 67108864, read back as &H4000000.
                 If FreqCheck > 10 Then
                     rig.Rig1.Mode = 33554432 'SSB AFTER 10
                 Else
@@ -69,10 +71,10 @@ Public Class form1
             End If
         End If
         ' Each preset branch stores the typed MHz as hertz in its field, so "50.2" becomes
-        ' 50200000, and then returns Button1 to tuning. An empty box leaves the field unchanged
-        ' but still disarms Button1.
+        ' 50200000, and then returns Button1 to tuning. An empty box, or text that is not a number,
+        ' leaves the field unchanged but still disarms Button1.
         If FreqButtonControl = "6M FM" Then
-            If TextBox1.Text <> "" Then
+            If IsNumeric(TextBox1.Text) Then
 
                 SixFM = TextBox1.Text * 1000000
             End If
@@ -80,7 +82,7 @@ Public Class form1
             FreqButtonControl = "Set freq"
         End If
         If FreqButtonControl = "6M SSB" Then
-            If TextBox1.Text <> "" Then
+            If IsNumeric(TextBox1.Text) Then
 
                 SixSSb = TextBox1.Text * 1000000
             End If
@@ -88,7 +90,7 @@ Public Class form1
             FreqButtonControl = "Set freq"
         End If
         If FreqButtonControl = "2M FM" Then
-            If TextBox1.Text <> "" Then
+            If IsNumeric(TextBox1.Text) Then
 
                 TwoFM = TextBox1.Text * 1000000
             End If
@@ -97,7 +99,7 @@ Public Class form1
 
         End If
         If FreqButtonControl = "2M SSB" Then
-            If TextBox1.Text <> "" Then
+            If IsNumeric(TextBox1.Text) Then
 
                 TwoSSB = TextBox1.Text * 1000000
             End If
@@ -105,7 +107,7 @@ Public Class form1
             FreqButtonControl = "Set freq"
         End If
         If FreqButtonControl = "70CM FM" Then
-            If TextBox1.Text <> "" Then
+            If IsNumeric(TextBox1.Text) Then
 
                 SeventyFM = TextBox1.Text * 1000000
             End If
@@ -114,7 +116,7 @@ Public Class form1
 
         End If
         If FreqButtonControl = "70CM SSB" Then
-            If TextBox1.Text <> "" Then
+            If IsNumeric(TextBox1.Text) Then
 
                 SeventySSB = TextBox1.Text * 1000000
             End If

@@ -33,6 +33,9 @@ Public Class Form1Tests
             Assert.Equal(1073741824, Rig().Mode)
             Assert.Equal("", form.TextBox1.Text)
             Assert.False(form.RadioButton1.Checked)
+            form.TextBox1.Text = "abc"
+            form.Button1.PerformClick()
+            Assert.Equal(145500000, Rig().Freq)
         End Using
     End Sub
 
@@ -82,6 +85,11 @@ Public Class Form1Tests
             Rig().Freq = 50000000
             form.Button4.PerformClick()
             Assert.Equal(145000000, Rig().Freq)
+
+            RightPress(form.Button4)
+            form.TextBox1.Text = "abc"
+            form.Button1.PerformClick()
+            Assert.Equal("Set freq", form.Button1.Text)
         End Using
     End Sub
 
