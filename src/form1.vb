@@ -186,25 +186,25 @@ Public Class form1
     ''' frequency from a new OmniRigX.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim MHzComputer As String
+        Dim ModeName As String
         Dim FreqtimerDecimal, DecimalControl As Decimal
         Dim ModeVar As Integer
         Dim rig As OmniRig.OmniRigX
 
-        MHzComputer = ""
+        ModeName = ""
         
         rig = New OmniRig.OmniRigX
         ModeVar = rig.Rig1.Mode
         ' A mode value not listed here leaves Label2 blank. CW, SSB and RTTY are each matched by
         ' two values.
-        If ModeVar = &H20000000 Then MHzComputer = "AM"
-        If ModeVar = &H1000000 Then MHzComputer = "CW"
-        If ModeVar = &H800000 Then MHzComputer = "CW"
-        If ModeVar = &H40000000 Then MHzComputer = "FM"
-        If ModeVar = &H4000000 Then MHzComputer = "SSB" '10 Meters
-        If ModeVar = &H2000000 Then MHzComputer = "SSB" '2M/70CM
-        If ModeVar = &H10000000 Then MHzComputer = "RTTY" 'Tryed but not sure
-        If ModeVar = &H8000000 Then MHzComputer = "RTTY" 'Not sure
+        If ModeVar = &H20000000 Then ModeName = "AM"
+        If ModeVar = &H1000000 Then ModeName = "CW"
+        If ModeVar = &H800000 Then ModeName = "CW"
+        If ModeVar = &H40000000 Then ModeName = "FM"
+        If ModeVar = &H4000000 Then ModeName = "SSB" '10 Meters
+        If ModeVar = &H2000000 Then ModeName = "SSB" '2M/70CM
+        If ModeVar = &H10000000 Then ModeName = "RTTY" 'Tryed but not sure
+        If ModeVar = &H8000000 Then ModeName = "RTTY" 'Not sure
 
         ' Adding and then subtracting 0.00001 as Decimal leaves the result with a scale of five
         ' places, so the label shows five decimals. For example, 144150000 Hz becomes 144.15, then
@@ -214,7 +214,7 @@ Public Class form1
         FreqtimerDecimal = FreqtimerDecimal + DecimalControl
         FreqtimerDecimal = FreqtimerDecimal - DecimalControl
         Label1.Text = FreqtimerDecimal
-        Label2.Text = MHzComputer
+        Label2.Text = ModeName
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
