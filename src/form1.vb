@@ -30,10 +30,8 @@ Public Class form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim FreqCompute As String
         Dim FreqCheck As Double
         Dim rig As OmniRig.OmniRigX
-        FreqCompute = TextBox1.Text
         rig = New OmniRig.OmniRigX
         ' Only this block tunes. It is tested before the preset branches, so a click that stores a
         ' preset and resets the state to "Set freq" does not also tune on that same click.
@@ -218,13 +216,11 @@ Public Class form1
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        Dim FreqDialogBox As Boolean
         Dim rig As OmniRig.OmniRigX
         rig = New OmniRig.OmniRigX
-        FreqDialogBox = True
         ' Setting DialogVisible to True shows OmniRig's setup dialog. This form never sets it back
         ' to False.
-        rig.DialogVisible = FreqDialogBox
+        rig.DialogVisible = True
     End Sub
 
     ''' <summary>
